@@ -62,6 +62,7 @@ Public Class Form1
         Dim i As Integer                                ' für fortlaufende Nummerierung
         i = 1
         ' Clearing first lets the second call replace the numbered tiles with blank ones.
+        disposeControls()
         GroupBox1.Controls.Clear()
         Dim My_Button As Button                         ' Dim eines Objekts
         For z = 0 To zmax - 1
@@ -92,6 +93,13 @@ Public Class Form1
         Next z
     End Sub
     '###################################################
+    Private Sub disposeControls()                       ' Gib die Controls der GroupBox und ihre eigenen Fonts frei
+        For Each alt As Control In GroupBox1.Controls.Cast(Of Control).ToArray()
+            If alt.Font IsNot GroupBox1.Font Then alt.Font.Dispose()
+            alt.Dispose()
+        Next
+    End Sub
+    '###################################################
     Private Sub Delay(ByVal zeit As Integer)
         Dim Startzeit As Integer
         Startzeit = System.Environment.TickCount
@@ -115,6 +123,7 @@ Public Class Form1
             Else
                 ToolStripStatusLabel1.Text = "Fehler!"
                 ' A wrong click removes all tiles, which ends the round.
+                disposeControls()
                 GroupBox1.Controls.Clear()
                 GroupBox1.Controls.Add(meinLabel)
                 meinLabel.Bounds = New Rectangle(130, 100, 200, 60)

@@ -28,11 +28,13 @@ Public Class Form1Tests
     <Fact>
     Public Sub RoundShowsNumbersThenBlankTilesHoldingThem()
         Dim shown As New Dictionary(Of Rectangle, String)
+        Dim numbered As New HashSet(Of Button)
         ' During the viewing time the timer notes the number that each tile shows.
         Using watcher As New Timer With {.Interval = 200}
             AddHandler watcher.Tick, Sub()
                                          For Each b As Button In Application.OpenForms.OfType(Of ZahlenMerken.Form1)().SelectMany(AddressOf Tiles).Where(Function(t) t.Text <> "")
                                              shown(b.Bounds) = b.Text
+                                             numbered.Add(b)
                                          Next
                                      End Sub
             watcher.Start()
@@ -43,6 +45,7 @@ Public Class Form1Tests
                 Assert.Equal(3, buttons.Select(Function(b) b.Left).Distinct().Count())
                 Assert.Equal(2, buttons.Select(Function(b) b.Top).Distinct().Count())
                 Assert.Equal({"1", "2", "3", "4", "5", "6"}, shown.Values.OrderBy(Function(t) t))
+                Assert.All(numbered, Sub(b) Assert.True(b.IsDisposed))
                 Assert.All(buttons, Sub(b)
                                         Assert.Equal("", b.Text)
                                         Assert.Equal(shown(b.Bounds), CStr(b.Tag))
@@ -63,6 +66,7 @@ Public Class Form1Tests
 
             buttons.First(Function(b) CStr(b.Tag) = "3").PerformClick()
             Assert.Empty(Tiles(form))
+            Assert.All(buttons, Sub(b) Assert.True(b.IsDisposed))
             Assert.Equal("Fehler!", form.GroupBox1.Controls.OfType(Of Label)().Single().Text)
             Assert.Equal("Fehler!", form.ToolStripStatusLabel1.Text)
         End Using
