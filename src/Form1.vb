@@ -118,7 +118,7 @@ Public Class Form1
             my_button.Visible = False
             ' The nth click is right only if the clicked tile holds the number n.
             check += 1
-            If CInt(check) = CInt(my_button.Tag) Then
+            If check = CInt(my_button.Tag) Then
                 ToolStripStatusLabel1.Text = "richtig"
             Else
                 ToolStripStatusLabel1.Text = "Fehler!"
